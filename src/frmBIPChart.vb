@@ -341,13 +341,14 @@ Public Class frmBIPChart
         start = i
 
         Try
-            ' The first row that names another team ends the run. If every row in the window
-            ' matches, end stays at i.
+            ' The first row that names another team ends the run. Each matching row moves end on,
+            ' so a run that fills the window or meets the last row ends at its last row read.
             For currentRow = i To i + 10
 
                 Dim OtherObject As Object = p.Players(currentRow)
 
                 If OtherObject(17) = team Then
+                    [end] = currentRow
                 Else
                     [end] = currentRow - 1
                     Exit Try
@@ -358,8 +359,6 @@ Public Class frmBIPChart
         Catch ex As Exception
 
 
-            [end] = i
-
         End Try
 
         Try
@@ -369,6 +368,7 @@ Public Class frmBIPChart
                 Dim OtherObject As Object = p.Players(currentRow)
 
                 If OtherObject(17) = team Then
+                    start = currentRow
                 Else
                     start = currentRow + 1
                     Exit Try
@@ -378,8 +378,6 @@ Public Class frmBIPChart
 
         Catch ex As Exception
 
-
-            start = i
 
         End Try
 
