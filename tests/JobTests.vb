@@ -1,6 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-
 ' The tests drive one UI thread's forms, so they run one at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
