@@ -40,9 +40,13 @@ Public Class JobTests
         Return shown
     End Function
 
-    ' Grid Display's rows, each as its cells joined by spaces.
-    Private Function GridRows(ByVal f As frmBIPChart) As String()
-        Dim stats = Dialog(Of frmStats)(AddressOf f.Button1.PerformClick, Sub(d) d.Close())
+    ' Clicks Grid Display and returns the grid it showed.
+    Private Function OpenGrid(ByVal f As frmBIPChart) As frmStats
+        Return Dialog(Of frmStats)(AddressOf f.Button1.PerformClick, Sub(d) d.Close())
+    End Function
+
+    ' The grid's rows, each as its cells joined by spaces.
+    Private Function GridRows(ByVal stats As frmStats) As String()
         Return (From r In stats.DataGridView1.Rows.Cast(Of DataGridViewRow)()
                 Select String.Join(" ", From c In stats.DataGridView1.Columns.Cast(Of DataGridViewColumn)() Select r.Cells(c.Index).Value)).ToArray()
     End Function
@@ -116,11 +120,11 @@ Public Class JobTests
     Public Sub GridDisplayBreaksDownEachSeasonOfThePlayer()
         Using f = OpenMain()
             f.cbPlayers.SelectedIndex = 4
-            Dim stats = Dialog(Of frmStats)(AddressOf f.Button1.PerformClick, Sub(d) d.Close())
+            Dim stats = OpenGrid(f)
             Assert.Equal("Breakdown for Baker Sam", stats.Text)
             ' 2004: 103 hits on 331 balls (37 pop-ups, 117 grounders, 93 fly balls, 84 liners);
             ' 2005: 145 on 453 (44, 169, 148, 92).
-            Assert.Equal({"2004 CHN .311 35.3% 28.1% 25.4% 11.2%", "2005 CHN .320 37.3% 32.7% 20.3% 9.7%"}, GridRows(f))
+            Assert.Equal({"2004 CHN .311 35.3% 28.1% 25.4% 11.2%", "2005 CHN .320 37.3% 32.7% 20.3% 9.7%"}, GridRows(stats))
         End Using
     End Sub
 
@@ -128,9 +132,9 @@ Public Class JobTests
     Public Sub GridDisplayKeepsTheWholeRunAtEitherEndOfTheList()
         Using f = OpenMain()
             f.cbPlayers.SelectedIndex = 2
-            Assert.Equal({"2003", "2004", "2005"}, GridRows(f).Select(Function(r) r.Split(" "c)(0)))
+            Assert.Equal({"2003", "2004", "2005"}, GridRows(OpenGrid(f)).Select(Function(r) r.Split(" "c)(0)))
             f.cbPlayers.SelectedIndex = 8
-            Assert.Equal({"2002", "2003", "2004"}, GridRows(f).Select(Function(r) r.Split(" "c)(0)))
+            Assert.Equal({"2002", "2003", "2004"}, GridRows(OpenGrid(f)).Select(Function(r) r.Split(" "c)(0)))
         End Using
     End Sub
 
