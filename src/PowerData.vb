@@ -6,7 +6,8 @@ Public Class PowerData
     Public Players As New Hashtable
 
     ''' <summary>
-    ''' None until a load succeeds, so the first Hitters or Pitchers load always reads the file.
+    ''' None until a load succeeds, and again once a file is not found and the list is left empty,
+    ''' so the next Hitters or Pitchers load always reads the file.
     ''' </summary>
     Public _pType As PlayerType = PlayerType.None
     Public Sub Load(ByVal cb As ComboBox, ByVal panel As StatusBarPanel, ByVal type As PlayerType)
@@ -35,34 +36,44 @@ Public Class PowerData
                 fs = New FileStream(filename, FileMode.Open)
             End If
         Catch
+            Me.TypeLoaded = PlayerType.None
             MsgBox(filename & " not found. Please place it in the folder with the executable.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "BIPChart")
             Exit Sub
         End Try
 
 
-        Dim reader As New StreamReader(fs)
-        Dim line As String
-        Dim numLines As Integer = 0
+        Try
+            Dim reader As New StreamReader(fs)
+            Dim line As String
+            Dim numLines As Integer = 0
 
-        'Skip the header
-        reader.ReadLine()
-        line = reader.ReadLine()
-        Dim words As String()
-        While line IsNot Nothing
-            words = line.Split(",")
-
-            ' Keys are 0-based data line numbers, added in the same order as the combo items, so
-            ' an item's index is its key.
-            Players.Add(numLines, words)
-            cb.Items.Add(words(17) & " " & words(18) & " " & words(19))
+            'Skip the header
+            reader.ReadLine()
             line = reader.ReadLine()
+            Dim words As String()
+            While line IsNot Nothing
+                words = line.Split(",")
+                ' A blank or short line is no player row (a row has 36 fields): it is skipped and
+                ' takes no key.
+                If words.Length < 36 Then
+                    line = reader.ReadLine()
+                    Continue While
+                End If
 
-            If numLines Mod 50 = 0 Then
-                panel.Text = "Loading " & words(17) & " " & numLines.ToString
-            End If
-            numLines += 1
-        End While
-        fs.Close()
+                ' Keys number the player rows from 0, added in the same order as the combo items,
+                ' so an item's index is its key.
+                Players.Add(numLines, words)
+                cb.Items.Add(words(17) & " " & words(18) & " " & words(19))
+                line = reader.ReadLine()
+
+                If numLines Mod 50 = 0 Then
+                    panel.Text = "Loading " & words(17) & " " & numLines.ToString
+                End If
+                numLines += 1
+            End While
+        Finally
+            fs.Close()
+        End Try
         If type = PlayerType.Hitters Then
             Me.TypeLoaded = PlayerType.Hitters
         Else

@@ -37,8 +37,9 @@ Public Class frmBIPChart
         fieldImage = pbGB.Image
         cleanField = pbTotals.Image
         ' Setting the index raises SelectedIndexChanged and draws the charts, which clone
-        ' fieldImage and cleanField, so both must be captured first.
-        cbPlayers.SelectedIndex = 0
+        ' fieldImage and cleanField, so both must be captured first. A file not found leaves the
+        ' list empty, with no entry to select.
+        If cbPlayers.Items.Count > 0 Then cbPlayers.SelectedIndex = 0
         cbHitters.Checked = True
 
     End Sub
@@ -302,8 +303,8 @@ Public Class frmBIPChart
         If Not p Is Nothing And cbHitters.Checked = True Then
             p.Load(cbPlayers, StatusBar1.Panels(0), PlayerType.Hitters)
             ' Selecting the first entry raises SelectedIndexChanged, which redraws the charts for
-            ' the new list.
-            cbPlayers.SelectedIndex = 0
+            ' the new list, if it was found.
+            If cbPlayers.Items.Count > 0 Then cbPlayers.SelectedIndex = 0
             cbPlayers.Focus()
         End If
     End Sub
@@ -311,14 +312,15 @@ Public Class frmBIPChart
     Private Sub cbPitchers_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbPitchers.CheckedChanged
         If Not p Is Nothing And cbPitchers.Checked = True Then
             p.Load(cbPlayers, StatusBar1.Panels(0), PlayerType.Pitchers)
-            cbPlayers.SelectedIndex = 0
+            If cbPlayers.Items.Count > 0 Then cbPlayers.SelectedIndex = 0
             cbPlayers.Focus()
         End If
     End Sub
 
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ShowOverview(cbPlayers.SelectedIndex)
+        ' With the list empty, or a typed text that names no entry, nothing is picked (-1).
+        If cbPlayers.SelectedIndex <> -1 Then ShowOverview(cbPlayers.SelectedIndex)
     End Sub
 
     ''' <summary>

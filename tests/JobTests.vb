@@ -7,8 +7,15 @@ Public Class JobTests
     ' 6-7 Carter Joe, 8-10 Dunn Eli (2002-2004).
 
     ' The program reads its data from the working directory, which is the build output folder.
-    Private Function OpenMain() As frmBIPChart
-        Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
+    ' Given text, it runs instead in a folder whose power.csv ends with that text and which has no
+    ' pitchers.csv.
+    Private Function OpenMain(Optional ByVal added As String = Nothing) As frmBIPChart
+        Dim folder = AppDomain.CurrentDomain.BaseDirectory
+        If added IsNot Nothing Then
+            folder = Directory.CreateDirectory(Path.Combine(folder, "other")).FullName
+            File.WriteAllText(Path.Combine(folder, "power.csv"), File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "power.csv")) & added)
+        End If
+        Directory.SetCurrentDirectory(folder)
         Dim f As New frmBIPChart
         f.Show()
         Return f
@@ -20,9 +27,9 @@ Public Class JobTests
         Return (From x In Enumerable.Range(0, b.Width) From y In Enumerable.Range(0, b.Height) Select b.GetPixel(x, y).ToArgb()).ToArray()
     End Function
 
-    ' Runs click, which opens a modal T; close is run on the dialog once it shows, and the dialog is
-    ' returned after it has closed. A dialog that close leaves open is closed on the next tick, so a
-    ' failing test ends rather than waits.
+    ' Runs click, which opens a modal T (the last form opened); close is run on the dialog once it
+    ' shows, and the dialog is returned after it has closed. A dialog that close leaves open is closed
+    ' on the next tick, so a failing test ends rather than waits.
     Private Function Dialog(Of T As Form)(ByVal click As Action, ByVal close As Action(Of T)) As T
         Dim shown As T = Nothing
         Dim timer As New Timer With {.Interval = 100}
@@ -30,7 +37,7 @@ Public Class JobTests
                                    If shown IsNot Nothing Then
                                        shown.Close()
                                    Else
-                                       shown = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+                                       shown = Application.OpenForms.OfType(Of T)().LastOrDefault()
                                        If shown IsNot Nothing Then close(shown)
                                    End If
                                End Sub
@@ -68,6 +75,11 @@ Public Class JobTests
             For Each pb In {f.pbTotals, f.pbGB, f.pbFly, f.pbPop, f.pbLD}
                 Assert.True(Pixels(pb.Image).Distinct().Count() > 1, pb.Name & " is blank")
             Next
+        End Using
+        ' A short line and a blank line at the end of the file are no player rows.
+        Using f = OpenMain("1,2,3" & vbLf & vbLf)
+            Assert.Equal(11, f.cbPlayers.Items.Count)
+            Assert.Equal("Ready", f.StatusBar1.Panels(0).Text)
         End Using
     End Sub
 
@@ -136,6 +148,26 @@ Public Class JobTests
             f.cbPlayers.SelectedIndex = 8
             Assert.Equal({"2002", "2003", "2004"}, GridRows(OpenGrid(f)).Select(Function(r) r.Split(" "c)(0)))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub AMissingFileIsNamedAndTheOtherTypeStillLoads()
+        Using f = OpenMain("")
+            Dim box = Dialog(Of Form)(Sub() f.cbPitchers.Checked = True, Sub(d) d.Close())
+            Assert.Equal("BIPChart", box.Text)
+            Assert.Empty(f.cbPlayers.Items)
+            ' With the list empty no entry is picked, and Grid Display opens nothing.
+            Assert.Null(OpenGrid(f))
+            f.cbHitters.Checked = True
+            Assert.Equal(11, f.cbPlayers.Items.Count)
+            Assert.Equal("Adams Tom NYA 2003", f.cbPlayers.Text)
+        End Using
+        ' Started with no power.csv, the window opens on an empty list once the message is closed.
+        File.Delete("power.csv")
+        Dim g As New frmBIPChart
+        Assert.NotNull(Dialog(Of Form)(AddressOf g.Show, Sub(d) d.Close()))
+        Assert.Empty(g.cbPlayers.Items)
+        g.Dispose()
     End Sub
 
     <Fact>
