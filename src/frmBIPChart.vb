@@ -77,7 +77,7 @@ Public Class frmBIPChart
 
         ' Column layout of a player row: 1-4 counts by type, 5-16 counts by direction (pop-ups
         ' 5-7, grounders 8-10, fly balls 11-13, line drives 14-16, each left/center/right), 17
-        ' team, 20-23 hits by type, 24-35 hits by direction in the same order as 5-16.
+        ' name, 20-23 hits by type, 24-35 hits by direction in the same order as 5-16.
         Dim GroundBalls As Integer = CInt(data(1))
         Dim GBHits As Integer = CInt(data(20))
         Dim FlyBalls As Integer = CInt(data(2))
@@ -324,8 +324,8 @@ Public Class frmBIPChart
     End Sub
 
     ''' <summary>
-    ''' Finds the run of rows sharing this row's team (column 17), looking at most 10 rows each way,
-    ''' and opens the grid on that run. It relies on a team's rows being next to each other in
+    ''' Finds the run of rows sharing this row's name (column 17), looking at most 10 rows each way,
+    ''' and opens the grid on that run. It relies on a player's rows being next to each other in
     ''' p.Players.
     ''' </summary>
     Private Sub ShowOverview(ByVal i As Integer)
@@ -334,22 +334,22 @@ Public Class frmBIPChart
         Dim currentRow As Integer
         Dim start As Integer
         Dim [end] As Integer
-        Dim team As String
+        Dim playerName As String
 
 
         Dim tData As Object = p.Players(i)
-        team = tData(17)
+        playerName = tData(17)
         [end] = i
         start = i
 
         Try
-            ' The first row that names another team ends the run. Each matching row moves end on,
+            ' The first row that names another player ends the run. Each matching row moves end on,
             ' so a run that fills the window or meets the last row ends at its last row read.
             For currentRow = i To i + 10
 
                 Dim OtherObject As Object = p.Players(currentRow)
 
-                If OtherObject(17) = team Then
+                If OtherObject(17) = playerName Then
                     [end] = currentRow
                 Else
                     [end] = currentRow - 1
@@ -369,7 +369,7 @@ Public Class frmBIPChart
 
                 Dim OtherObject As Object = p.Players(currentRow)
 
-                If OtherObject(17) = team Then
+                If OtherObject(17) = playerName Then
                     start = currentRow
                 Else
                     start = currentRow + 1
@@ -383,7 +383,7 @@ Public Class frmBIPChart
 
         End Try
 
-        ' The grid form gets the bounds of the team run and the full player list.
+        ' The grid form gets the bounds of the player's run and the full player list.
         Dim f As New frmStats(start, [end], p.Players)
         f.ShowDialog()
 
