@@ -17,7 +17,7 @@ Public Class frmBIPChart
 
     Private p As PowerData
     Private fieldImage As System.Drawing.Image
-    Private cleanField As System.Drawing.Image
+    Private totalsImage As System.Drawing.Image
 
 
     Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -35,9 +35,9 @@ Public Class frmBIPChart
         ' Keep the unmarked pictures before anything is drawn; every chart is drawn on a fresh
         ' clone of these so text from an earlier player never piles up.
         fieldImage = pbGB.Image
-        cleanField = pbTotals.Image
+        totalsImage = pbTotals.Image
         ' Setting the index raises SelectedIndexChanged and draws the charts, which clone
-        ' fieldImage and cleanField, so both must be captured first. A file not found leaves the
+        ' fieldImage and totalsImage, so both must be captured first. A file not found leaves the
         ' list empty, with no entry to select.
         If cbPlayers.Items.Count > 0 Then cbPlayers.SelectedIndex = 0
         cbHitters.Checked = True
@@ -97,7 +97,7 @@ Public Class frmBIPChart
 
         'totals
 
-        Dim totals As Image = cleanField.Clone
+        Dim totals As Image = totalsImage.Clone
 
         Dim g As Graphics = Graphics.FromImage(totals)
 
