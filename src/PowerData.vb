@@ -1,7 +1,6 @@
 Imports System.IO
 
 Public Class PowerData
-    Inherits Object
 
     Public Players As New Hashtable
 
