@@ -337,8 +337,7 @@ Public Class frmBIPChart
         Dim playerName As String
 
 
-        Dim tData As Object = p.Players(i)
-        playerName = tData(17)
+        playerName = p.Players(i)(17)
         [end] = i
         start = i
 
@@ -347,9 +346,7 @@ Public Class frmBIPChart
             ' so a run that fills the window or meets the last row ends at its last row read.
             For currentRow = i To i + 10
 
-                Dim OtherObject As Object = p.Players(currentRow)
-
-                If OtherObject(17) = playerName Then
+                If p.Players(currentRow)(17) = playerName Then
                     [end] = currentRow
                 Else
                     [end] = currentRow - 1
@@ -367,9 +364,7 @@ Public Class frmBIPChart
             ' Walks back from i itself, so the first row read always matches.
             For currentRow = i To i - 10 Step -1
 
-                Dim OtherObject As Object = p.Players(currentRow)
-
-                If OtherObject(17) = playerName Then
+                If p.Players(currentRow)(17) = playerName Then
                     start = currentRow
                 Else
                     start = currentRow + 1
