@@ -20,7 +20,7 @@ Public Class frmBIPChart
     Private totalsImage As System.Drawing.Image
 
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmBIPChart_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Show and paint the form before the load so the window and the status panel handed to
         ' Load are visible while it runs.
@@ -251,7 +251,7 @@ Public Class frmBIPChart
     End Sub
 
     ' comes with the combobox and handles autoselect
-    Private Sub ComboBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cbPlayers.KeyPress
+    Private Sub cbPlayers_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cbPlayers.KeyPress
         ' ignore keys like BACKSPACE, DEL and other control characters
         If Char.IsControl(e.KeyChar) Then Exit Sub
         With cbPlayers
